@@ -24,10 +24,14 @@ Public Class FrmCraps
         'Roll 1.
         Die1 = RandomNumber.Next(1, 7)
         ' Next(1, 7) excludes 7, so files Die1.gif to Die6.gif must exist.
+        Dim OldImage As Image = picDie1.Image
         picDie1.Image = Image.FromFile(IO.Path.Combine(MyLocation, "Die" & Die1 & ".gif"))
+        If OldImage IsNot Nothing Then OldImage.Dispose()
         'Roll 2.
         Die2 = RandomNumber.Next(1, 7)
+        OldImage = picDie2.Image
         picDie2.Image = Image.FromFile(IO.Path.Combine(MyLocation, "Die" & Die2 & ".gif"))
+        If OldImage IsNot Nothing Then OldImage.Dispose()
         'Dice animation effect.
         FlickerCounter += 1
         ' At 50 ms per tick, twenty ticks give about one second; the last faces drawn remain as
